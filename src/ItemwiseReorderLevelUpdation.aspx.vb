@@ -7,6 +7,7 @@ Imports Cylaza.Sysatro.CAS.Domain
 
 Partial Class PharmacyStore_ItemwiseReorderLevelUpdation
     Inherits System.Web.UI.Page
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private _DtList As New DataTable
     Private _genFun As New GenFunction

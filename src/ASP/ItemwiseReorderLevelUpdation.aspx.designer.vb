@@ -86,7 +86,7 @@ Namespace ASP
             Dim jqueryUiLink, listboxLink, styleLink, recordLink As HtmlLink
             Dim parser As IParserAccessor = head
             parser.AddParsedSubObject(pageTitle)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(0, 528, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(0, 5, True))
             jqueryUiLink = __BuildControl__control3()
             parser.AddParsedSubObject(jqueryUiLink)
             listboxLink = __BuildControl__control4()
@@ -96,7 +96,7 @@ Namespace ASP
             parser.AddParsedSubObject(styleLink)
             recordLink = __BuildControl__control6()
             parser.AddParsedSubObject(recordLink)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(528, 10098, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(5, 1, True))
             Return head
         End Function
 
@@ -150,10 +150,10 @@ Namespace ASP
         Private Sub __BuildControl__control9(ByVal ctrl As Control)
             Dim selectAll As CheckBox
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(10626, 718, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(6, 472, True))
             selectAll = __BuildControl__control10()
             parser.AddParsedSubObject(selectAll)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(11344, 279, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(478, 605, True))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -271,10 +271,10 @@ Namespace ASP
             Dim categoryRepeater As Repeater
             Dim showButton, cancelButton As Button
             Dim parser As IParserAccessor = div
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(11623, 429, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1083, 785, True))
             categoryRepeater = __BuildControlrptCategory()
             parser.AddParsedSubObject(categoryRepeater)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(12052, 601, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1868, 466, True))
             showButton = __BuildControlbtnShow()
             parser.AddParsedSubObject(showButton)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        "))
@@ -287,7 +287,7 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control16(ByVal ctrl As Control)
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(12653, 3314, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2334, 2544, True))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -640,7 +640,7 @@ Namespace ASP
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    <div id=""DivRpt"" class=""LGBorder"" style=""width: 100%; box-sizing: border-box; overflow: auto;" & vbCrLf & "                        margin-left: 0px; margin-top: 3px;"">" & vbCrLf & "                        "))
             updationRepeater = __BuildControlrptReorderUpdation()
             parser.AddParsedSubObject(updationRepeater)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(15967, 535, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4878, 25, True))
             saveButton = __BuildControlbtSave()
             parser.AddParsedSubObject(saveButton)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                        "))
@@ -708,7 +708,7 @@ Namespace ASP
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
             progress = __BuildControldivLoadMessage()
             parser.AddParsedSubObject(progress)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(16502, 445, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4903, 5, True))
             panel = __BuildControlUpdatePanel1()
             parser.AddParsedSubObject(panel)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
