@@ -17,6 +17,7 @@ PGPASSWORD=pharmacy psql -h 127.0.0.1 -U pharmacy -d pharmacy -v ON_ERROR_STOP=1
 dotnet build src/App.vbproj -nologo -v quiet
 
 run=$(mktemp -d)
+chmod 755 "$run"
 cat > "$run/nginx.conf" <<CONF
 daemon off;
 pid $run/nginx.pid;
