@@ -11,6 +11,7 @@
     <script type="text/javascript" src="../jqueryui/js/listbox.js"></script>
     <link href="../css/EMRStyle.css" rel="stylesheet" type="text/css" />
     <link href="../css/EMRPatientRecord.css" rel="stylesheet" type="text/css" />
+    <script type="text/javascript" src="../js/ItemwiseReorderLevelUpdation.js"></script>
 </head>
 <body>
     <div id="divErrorMessage" style="">

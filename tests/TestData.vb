@@ -13,7 +13,7 @@ Public Module TestData
     End Sub
 
     Public Sub Remove()
-        Execute("DELETE FROM storestock WHERE it_code BETWEEN 9001 AND 9003;
+        Execute("DELETE FROM storestock WHERE storecounter = 'TEST' OR it_code BETWEEN 9001 AND 9003;
                  DELETE FROM item WHERE it_code BETWEEN 9001 AND 9003;
                  DELETE FROM medcategory WHERE medcatcode LIKE 'ZT%';")
     End Sub

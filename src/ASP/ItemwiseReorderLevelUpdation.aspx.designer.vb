@@ -96,7 +96,7 @@ Namespace ASP
             parser.AddParsedSubObject(styleLink)
             recordLink = __BuildControl__control6()
             parser.AddParsedSubObject(recordLink)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(5, 1, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(5, 90, True))
             Return head
         End Function
 
@@ -150,10 +150,10 @@ Namespace ASP
         Private Sub __BuildControl__control9(ByVal ctrl As Control)
             Dim selectAll As CheckBox
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(6, 472, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(95, 472, True))
             selectAll = __BuildControl__control10()
             parser.AddParsedSubObject(selectAll)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(478, 605, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(567, 605, True))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -271,10 +271,10 @@ Namespace ASP
             Dim categoryRepeater As Repeater
             Dim showButton, cancelButton As Button
             Dim parser As IParserAccessor = div
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1083, 785, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1172, 785, True))
             categoryRepeater = __BuildControlrptCategory()
             parser.AddParsedSubObject(categoryRepeater)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1868, 466, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1957, 466, True))
             showButton = __BuildControlbtnShow()
             parser.AddParsedSubObject(showButton)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        "))
@@ -287,7 +287,7 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control16(ByVal ctrl As Control)
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2334, 2544, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2423, 2544, True))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -640,7 +640,7 @@ Namespace ASP
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    <div id=""DivRpt"" class=""LGBorder"" style=""width: 100%; box-sizing: border-box; overflow: auto;" & vbCrLf & "                        margin-left: 0px; margin-top: 3px;"">" & vbCrLf & "                        "))
             updationRepeater = __BuildControlrptReorderUpdation()
             parser.AddParsedSubObject(updationRepeater)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4878, 25, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4967, 25, True))
             saveButton = __BuildControlbtSave()
             parser.AddParsedSubObject(saveButton)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                        "))
@@ -708,7 +708,7 @@ Namespace ASP
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
             progress = __BuildControldivLoadMessage()
             parser.AddParsedSubObject(progress)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4903, 5, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4992, 5, True))
             panel = __BuildControlUpdatePanel1()
             parser.AddParsedSubObject(panel)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
