@@ -118,6 +118,17 @@ Public Class PageTests
     End Sub
 
     <Fact>
+    Public Sub Save_RowThatCannotBeWritten_RollsBackTheOthers()
+        Dim page As PageClient = Shown("ZTA", "ZT'Q")
+        Dim changes As Dictionary(Of String, String) = Entries(page, {"1", "100", "10", "20", "30"}, {"1", "100", "10", "20", "30"})
+        changes(page.RowField("hdnItemcode", "9002", "hdnItemcode")) = "9999"
+        page.Click("btSave", changes)
+
+        Assert.Equal({"Error: Failed to save data"}, page.Messages())
+        Assert.Equal("10,50,20,30,40", TestData.Levels(9001))
+    End Sub
+
+    <Fact>
     Public Sub Save_TextThatIsNoNumber_FailsToSave()
         Dim page As PageClient = Shown("ZTA")
         page.Click("btSave", Entry(page, 9001, "1O", "100", "10", "20", "30"))
