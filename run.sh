@@ -41,7 +41,7 @@ CONF
 trap 'kill $(jobs -p) 2>/dev/null; wait; rm -rf "$run"' EXIT
 fastcgi-mono-server4 /applications=/:"$root/src" /socket=tcp:127.0.0.1:9000 &
 nginx -c "$run/nginx.conf" &
-until curl -sf -o /dev/null "http://127.0.0.1:8080/SignIn.axd?StoreCounter=1"; do sleep 1; done
+for _ in $(seq 120); do curl -sf -o /dev/null "http://127.0.0.1:8080/SignIn.axd?StoreCounter=1" && break; sleep 1; done
 echo "Serving on http://127.0.0.1:8080/ - open http://127.0.0.1:8080/SignIn.axd?StoreCounter=1"
 
 if [ "${1:-}" = test ]; then
