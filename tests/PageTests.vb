@@ -36,7 +36,8 @@ Public Class PageTests
         Return changes
     End Function
 
-    Private Shared Function Shown(ByVal page As PageClient, ByVal itemCode As Integer) As String
+    ''' <summary>The item's five level boxes as the page shows them, comma-separated.</summary>
+    Private Shared Function ShownLevels(ByVal page As PageClient, ByVal itemCode As Integer) As String
         Return String.Join(",", LevelBoxes.Select(Function(box) page.Field(page.RowField("hdnItemcode", itemCode.ToString(), box))))
     End Function
 
@@ -64,10 +65,10 @@ Public Class PageTests
         Dim page As PageClient = Shown("ZTA", "ZT'Q")
 
         Assert.Empty(page.Messages())
-        Assert.Equal("10,50,20,30,40", Shown(page, 9001))
+        Assert.Equal("10,50,20,30,40", ShownLevels(page, 9001))
         ' 9002 has stock only at another store counter, so its levels are blank here.
         Assert.Contains("Test Quoted Syrup", page.Html)
-        Assert.Equal(",,,,", Shown(page, 9002))
+        Assert.Equal(",,,,", ShownLevels(page, 9002))
         Assert.DoesNotContain("Test Other Item", page.Html)
         Assert.DoesNotContain("tblCategory", page.Html)
     End Sub
