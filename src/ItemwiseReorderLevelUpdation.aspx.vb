@@ -145,7 +145,7 @@ Partial Class PharmacyStore_ItemwiseReorderLevelUpdation
                     ' Integer.Parse throw, and the outer Catch reports "Failed to save data".
                     ' Equal minimum and maximum stock pass this check.
                     If Integer.Parse(IIf(CType(.Items(i).FindControl("txtMinStock"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtMinStock"), HtmlInputText).Value)) > Integer.Parse(IIf(CType(.Items(i).FindControl("txtMaxStock"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtMaxStock"), HtmlInputText).Value)) Then
-                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + CType(.Items(i).FindControl("lblItem"), Label).Text + ") Maximum stock must be greater than minimum stock')", False)
+                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + HttpUtility.JavaScriptStringEncode(CType(.Items(i).FindControl("lblItem"), Label).Text) + ") Maximum stock must be greater than minimum stock')", False)
                         ' Focus moves to the box named in the message, so the user lands on the
                         ' value to change.
                         CType(.Items(i).FindControl("txtMinStock"), HtmlInputText).Focus()
@@ -155,53 +155,53 @@ Partial Class PharmacyStore_ItemwiseReorderLevelUpdation
                     End If
 
                     If Integer.Parse(IIf(CType(.Items(i).FindControl("txtMaxStock"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtMaxStock"), HtmlInputText).Value)) < Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMin"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMin"), HtmlInputText).Value)) Then
-                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + CType(.Items(i).FindControl("lblItem"), Label).Text + ") Maximum stock must not be less than minimum reorder level')", False)
+                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + HttpUtility.JavaScriptStringEncode(CType(.Items(i).FindControl("lblItem"), Label).Text) + ") Maximum stock must not be less than minimum reorder level')", False)
                         CType(.Items(i).FindControl("txtMaxStock"), HtmlInputText).Focus()
                         Exit Sub
                     End If
                     If Integer.Parse(IIf(CType(.Items(i).FindControl("txtMaxStock"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtMaxStock"), HtmlInputText).Value)) < Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMedium"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMedium"), HtmlInputText).Value)) Then
-                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + CType(.Items(i).FindControl("lblItem"), Label).Text + ") Maximum stock must not be less than medium reorder level')", False)
+                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + HttpUtility.JavaScriptStringEncode(CType(.Items(i).FindControl("lblItem"), Label).Text) + ") Maximum stock must not be less than medium reorder level')", False)
                         CType(.Items(i).FindControl("txtMaxStock"), HtmlInputText).Focus()
                         Exit Sub
                     End If
                     If Integer.Parse(IIf(CType(.Items(i).FindControl("txtMaxStock"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtMaxStock"), HtmlInputText).Value)) < Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMax"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMax"), HtmlInputText).Value)) Then
-                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + CType(.Items(i).FindControl("lblItem"), Label).Text + ") Maximum stock must not be less than maximum reorder level')", False)
+                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + HttpUtility.JavaScriptStringEncode(CType(.Items(i).FindControl("lblItem"), Label).Text) + ") Maximum stock must not be less than maximum reorder level')", False)
                         CType(.Items(i).FindControl("txtMaxStock"), HtmlInputText).Focus()
                         Exit Sub
                     End If
 
                     If Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMin"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMin"), HtmlInputText).Value)) > Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMedium"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMedium"), HtmlInputText).Value)) Then
-                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + CType(.Items(i).FindControl("lblItem"), Label).Text + ") Minimum reorder level must not be greater than medium reorder level')", False)
+                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + HttpUtility.JavaScriptStringEncode(CType(.Items(i).FindControl("lblItem"), Label).Text) + ") Minimum reorder level must not be greater than medium reorder level')", False)
                         CType(.Items(i).FindControl("txtReorderMin"), HtmlInputText).Focus()
                         Exit Sub
                     End If
                     If Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMin"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMin"), HtmlInputText).Value)) > Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMax"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMax"), HtmlInputText).Value)) Then
-                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + CType(.Items(i).FindControl("lblItem"), Label).Text + ") Minimum reorder level must not be greater than maximum reorder level')", False)
+                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + HttpUtility.JavaScriptStringEncode(CType(.Items(i).FindControl("lblItem"), Label).Text) + ") Minimum reorder level must not be greater than maximum reorder level')", False)
                         CType(.Items(i).FindControl("txtReorderMin"), HtmlInputText).Focus()
                         Exit Sub
                     End If
                     If Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMedium"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMedium"), HtmlInputText).Value)) < Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMin"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMin"), HtmlInputText).Value)) Then
-                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + CType(.Items(i).FindControl("lblItem"), Label).Text + ") Medium  reorder level must be greater than minimum reorder level')", False)
+                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + HttpUtility.JavaScriptStringEncode(CType(.Items(i).FindControl("lblItem"), Label).Text) + ") Medium  reorder level must be greater than minimum reorder level')", False)
                         CType(.Items(i).FindControl("txtReorderMedium"), HtmlInputText).Focus()
                         Exit Sub
                     End If
                     If Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMedium"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMedium"), HtmlInputText).Value)) > Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMax"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMax"), HtmlInputText).Value)) Then
-                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + CType(.Items(i).FindControl("lblItem"), Label).Text + ") Maximum reorder level must be greater than medium reorder level')", False)
+                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + HttpUtility.JavaScriptStringEncode(CType(.Items(i).FindControl("lblItem"), Label).Text) + ") Maximum reorder level must be greater than medium reorder level')", False)
                         CType(.Items(i).FindControl("txtReorderMedium"), HtmlInputText).Focus()
                         Exit Sub
                     End If
                     If Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMax"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMax"), HtmlInputText).Value)) < Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMedium"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMedium"), HtmlInputText).Value)) Then
-                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + CType(.Items(i).FindControl("lblItem"), Label).Text + ") Maximum reorder level must be greater than medium reorder level')", False)
+                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + HttpUtility.JavaScriptStringEncode(CType(.Items(i).FindControl("lblItem"), Label).Text) + ") Maximum reorder level must be greater than medium reorder level')", False)
                         CType(.Items(i).FindControl("txtReorderMax"), HtmlInputText).Focus()
                         Exit Sub
                     End If
                     If Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMax"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMax"), HtmlInputText).Value)) > Integer.Parse(IIf(CType(.Items(i).FindControl("txtMaxStock"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtMaxStock"), HtmlInputText).Value)) Then
-                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + CType(.Items(i).FindControl("lblItem"), Label).Text + ") Maximum reorder level must not be greater than maximum stock')", False)
+                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + HttpUtility.JavaScriptStringEncode(CType(.Items(i).FindControl("lblItem"), Label).Text) + ") Maximum reorder level must not be greater than maximum stock')", False)
                         CType(.Items(i).FindControl("txtReorderMax"), HtmlInputText).Focus()
                         Exit Sub
                     End If
                     If Integer.Parse(IIf(CType(.Items(i).FindControl("txtMinStock"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtMinStock"), HtmlInputText).Value)) > Integer.Parse(IIf(CType(.Items(i).FindControl("txtReorderMin"), HtmlInputText).Value = "", 0, CType(.Items(i).FindControl("txtReorderMin"), HtmlInputText).Value)) Then
-                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + CType(.Items(i).FindControl("lblItem"), Label).Text + ") Minimum stock must be less than or equal to minimum reorder level')", False)
+                        _genFun.RunScript(Me, "ShowError('Warning','(Item-" + HttpUtility.JavaScriptStringEncode(CType(.Items(i).FindControl("lblItem"), Label).Text) + ") Minimum stock must be less than or equal to minimum reorder level')", False)
                         CType(.Items(i).FindControl("txtMinStock"), HtmlInputText).Focus()
                         Exit Sub
                     End If
