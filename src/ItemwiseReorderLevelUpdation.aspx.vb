@@ -89,8 +89,8 @@ Partial Class PharmacyStore_ItemwiseReorderLevelUpdation
                 ' counter is used again when saving.
                 ldtFinal = New PharmacyStoreBLL().GetItemwiseReorderUpdation(Session("StoreCounter"), str)
 
-                ' A query that returns no rows shows the warning and keeps the category list open.
-                If ldtFinal.Rows.Count > 0 Then
+                ' No table, or a query that returns no rows, shows the warning and keeps the category list open.
+                If ldtFinal IsNot Nothing AndAlso ldtFinal.Rows.Count > 0 Then
                     If ldtFinal Is Nothing Then
                         _genFun.RunScript(Me, "ShowError('Warning','No records found for these values')", False)
                         hidFocus.Value = "input[aria-controls=tblCategory]"
