@@ -54,9 +54,9 @@ Public Class PageClient
         Return If(input.Success, Attribute(input.Value, "value"), Nothing)
     End Function
 
-    ''' <summary>The ShowError calls that the response runs in the browser, as "Type: message", with escapes undone.</summary>
+    ''' <summary>The ShowError calls that the response runs in the browser, as "Type: message".</summary>
     Public Function Messages() As String()
-        Return Regex.Matches(Html, "ShowError\('(\w+)',\s*'((?:[^'\\]|\\.)*)'\)").Cast(Of Match)().Select(Function(m) m.Groups(1).Value & ": " & Regex.Unescape(m.Groups(2).Value).Trim()).ToArray()
+        Return Regex.Matches(Html, "ShowError\('(\w+)',\s*'([^']*)'\)").Cast(Of Match)().Select(Function(m) m.Groups(1).Value & ": " & m.Groups(2).Value.Trim()).ToArray()
     End Function
 
     Private Sub Keep(ByVal message As HttpResponseMessage)

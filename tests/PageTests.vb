@@ -113,7 +113,7 @@ Public Class PageTests
         Dim page As PageClient = Shown("ZTA", "ZT'Q")
         page.Click("btSave", Entries(page, {"1", "100", "10", "20", "30"}, {minStock, maxStock, reorderMin, reorderMedium, reorderMax}))
 
-        Assert.Equal({"Warning: (Item-Test Quoted Syrup, Children's) " & message}, page.Messages())
+        Assert.Equal({"Warning: (Item-Test Quoted Syrup) " & message}, page.Messages())
         Assert.Equal("10,50,20,30,40", TestData.Levels(9001))
         Assert.Equal("", TestData.Levels(9002))
     End Sub

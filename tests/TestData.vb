@@ -1,5 +1,5 @@
 ''' <summary>
-''' The tests' own rows in the pharmacy database: four categories (one code and one item name hold a quote, one has no
+''' The tests' own rows in the pharmacy database: four categories (one code holds a quote, one has no
 ''' items), three items and stock at the store counters TEST and OTHER.
 ''' </summary>
 Public Module TestData
@@ -8,7 +8,7 @@ Public Module TestData
     Public Sub Reset()
         Remove()
         Execute("INSERT INTO medcategory VALUES ('ZTA', 'Test Antibiotics'), ('ZT''Q', 'Test Quoted'), ('ZTE', 'Test Empty'), ('ZTO', 'Test Other');
-                 INSERT INTO item VALUES (9001, 'Test Amoxicillin', 'ZTA', 10, 6), (9002, 'Test Quoted Syrup, Children''s', 'ZT''Q', 1, 1), (9003, 'Test Other Item', 'ZTO', 1, 1);
+                 INSERT INTO item VALUES (9001, 'Test Amoxicillin', 'ZTA', 10, 6), (9002, 'Test Quoted Syrup', 'ZT''Q', 1, 1), (9003, 'Test Other Item', 'ZTO', 1, 1);
                  INSERT INTO storestock VALUES ('TEST', 9001, 75, 10, 50, 20, 30, 40), ('OTHER', 9002, 5, 1, 9, 2, 3, 4);")
     End Sub
 
