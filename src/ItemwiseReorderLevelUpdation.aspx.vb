@@ -9,9 +9,7 @@ Partial Class PharmacyStore_ItemwiseReorderLevelUpdation
     Inherits System.Web.UI.Page
     Implements System.Web.SessionState.IRequiresSessionState
 
-    Private _DtList As New DataTable
     Private _genFun As New GenFunction
-    Private _PharmacyStoreBLL As New PharmacyStoreBLL
 
 #Region "Page Load"
 
@@ -43,7 +41,7 @@ Partial Class PharmacyStore_ItemwiseReorderLevelUpdation
     ''' Purpose     : For Fill Category
     ''' </summary>
     Private Sub FillCategory()
-        Dim _tblCategory As New DataTable
+        Dim _tblCategory As DataTable
 
         Try
             _tblCategory = New MedicineBLL().GetMedCategory("")
@@ -80,10 +78,9 @@ Partial Class PharmacyStore_ItemwiseReorderLevelUpdation
                     str = str & "'" & CType(rptCategory.Items(i).FindControl("hdnCatCode"), HtmlInputHidden).Value.Replace("'", "''") & "',"
                 End If
             Next
-            Dim charc() As Char = {","}
             ' If no box is checked the string stays empty, and the "Please select category" branch
             ' runs instead of a query.
-            str = str.TrimEnd(charc)
+            str = str.TrimEnd(","c)
             If str <> "" Then
                 ' The quoted list and the session store counter are passed as they are. The same
                 ' counter is used again when saving.
@@ -128,7 +125,6 @@ Partial Class PharmacyStore_ItemwiseReorderLevelUpdation
     ''' Purpose     : For Save button
     ''' </summary>
     Protected Sub btSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btSave.Click
-        Dim _PharmacyStoreBLL As New PharmacyStoreBLL
         Dim _ResultList As New List(Of ReOrderUpdationStoreDTO)
         Dim _ReOrderUpdationDTO As ReOrderUpdationStoreDTO
         Try
@@ -221,7 +217,6 @@ Partial Class PharmacyStore_ItemwiseReorderLevelUpdation
                     _ResultList.Add(_ReOrderUpdationDTO)
                 Next
             End With
-            _result = New Object
             _result = New PharmacyStoreBLL().SaveReOrderUpdation(_ResultList, Session("StoreCounter"))
             ' A message appears only when the result is a Boolean. Any other result leaves the
             ' entry panel open and shows no message.
