@@ -69,22 +69,22 @@ Partial Class PharmacyStore_ItemwiseReorderLevelUpdation
         Try
             Dim ldtFinal As DataTable
             Dim i As Integer
-            Dim str As String = ""
+            Dim categoryCodes As String = ""
             For i = 0 To rptCategory.Items.Count - 1
                 If CType(rptCategory.Items(i).FindControl("chkRoWSelect"), CheckBox).Checked Then
                     ' Each checked code is wrapped in single quotes, and any quote inside it is
                     ' doubled so it stays inside its own quotes. For example, codes A and B'C give
                     ' 'A','B''C', once the trailing comma is trimmed.
-                    str = str & "'" & CType(rptCategory.Items(i).FindControl("hdnCatCode"), HtmlInputHidden).Value.Replace("'", "''") & "',"
+                    categoryCodes = categoryCodes & "'" & CType(rptCategory.Items(i).FindControl("hdnCatCode"), HtmlInputHidden).Value.Replace("'", "''") & "',"
                 End If
             Next
             ' If no box is checked the string stays empty, and the "Please select category" branch
             ' runs instead of a query.
-            str = str.TrimEnd(","c)
-            If str <> "" Then
+            categoryCodes = categoryCodes.TrimEnd(","c)
+            If categoryCodes <> "" Then
                 ' The quoted list and the session store counter are passed as they are. The same
                 ' counter is used again when saving.
-                ldtFinal = New PharmacyStoreBLL().GetItemwiseReorderUpdation(Session("StoreCounter"), str)
+                ldtFinal = New PharmacyStoreBLL().GetItemwiseReorderUpdation(Session("StoreCounter"), categoryCodes)
 
                 ' No table, or a query that returns no rows, shows the warning and keeps the category list open.
                 If ldtFinal IsNot Nothing AndAlso ldtFinal.Rows.Count > 0 Then
